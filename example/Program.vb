@@ -5,19 +5,10 @@ Module Program
     Private Class DemoPanel
         Inherits IDSComm
 
-        Private mSettings As ICommSettings
-
         Public Overrides Property Settings() As ICommSettings
-            Get
-                Return mSettings
-            End Get
-            Set(ByVal value As ICommSettings)
-                mSettings = value
-            End Set
-        End Property
 
         Public Overrides Function CommStartup() As Integer
-            Console.WriteLine("Starting up with " & mSettings.DataLocks.Count & " data locks")
+            Console.WriteLine("Starting up with " & Settings.DataLocks.Count & " data locks")
             Return IDSComm.eEventCodes.SDIConnected
         End Function
 

@@ -4,19 +4,11 @@ Public Class DSCommTests
         Inherits IDSComm
 
         Public Seen As IDSComm.eUnattendedActions
-        Private mSettings As ICommSettings
 
         Public Overrides Property Settings() As ICommSettings
-            Get
-                Return mSettings
-            End Get
-            Set(ByVal value As ICommSettings)
-                mSettings = value
-            End Set
-        End Property
 
         Public Overrides Function CommStartup() As Integer
-            Return mSettings.DataLocks.Count
+            Return Settings.DataLocks.Count
         End Function
 
         Public Overrides Function DoUnattended(ByRef Actions As IDSComm.eUnattendedActions) As Integer

@@ -3,66 +3,28 @@ Public Class DSObjectTests
     Private Class TestObject
         Inherits IDSObject
 
-        Private mKey As String
         Private mValue As Object
-        Private mParent As Object
-        Private mI, mS, mP As Integer
         Public ParentWhenValueSet As Object
 
         Public Overrides Property Key() As String
-            Get
-                Return mKey
-            End Get
-            Set(ByVal value As String)
-                mKey = value
-            End Set
-        End Property
 
         Public Overrides Property Value() As Object
             Get
                 Return mValue
             End Get
             Set(ByVal value As Object)
-                ParentWhenValueSet = mParent
+                ParentWhenValueSet = Parent
                 mValue = value
             End Set
         End Property
 
         Public Overrides Property Parent() As Object
-            Get
-                Return mParent
-            End Get
-            Set(ByVal value As Object)
-                mParent = value
-            End Set
-        End Property
 
         Public Overrides Property I() As Integer
-            Get
-                Return mI
-            End Get
-            Set(ByVal value As Integer)
-                mI = value
-            End Set
-        End Property
 
         Public Overrides Property S() As Integer
-            Get
-                Return mS
-            End Get
-            Set(ByVal value As Integer)
-                mS = value
-            End Set
-        End Property
 
         Public Overrides Property P() As Integer
-            Get
-                Return mP
-            End Get
-            Set(ByVal value As Integer)
-                mP = value
-            End Set
-        End Property
     End Class
 
     <Fact>
