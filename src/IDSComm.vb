@@ -76,7 +76,7 @@ Public Class IDSComm
     ''' Actions can carry several bits at once. It is passed ByRef, so an override can change the
     ''' caller's variable.
     ''' </summary>
-    Overridable Function DoUnattended(ByRef Actions As IDSComm.eUnattendedActions) As Integer
+    Overridable Function DoUnattended(ByRef Actions As eUnattendedActions) As Integer
 
     End Function
 
@@ -92,11 +92,11 @@ Public Class IDSComm
         End Set
     End Property
 
-    Overridable Property Pif() As NET_RpsTLB.IPifDef
+    Overridable Property Pif() As IPifDef
         Get
 
         End Get
-        Set(ByVal value As NET_RpsTLB.IPifDef)
+        Set(ByVal value As IPifDef)
 
         End Set
     End Property
